@@ -16,7 +16,7 @@ Public Class FTestDB
     End Sub
 
     Friend Sub ParametroConexion()
-        Dim NombreDB As String = "D:\Tmp\TestAccesDBSimpleConMostrarYAgregar\MonStock2013.accdb"
+        Dim NombreDB As String = Configuration.ConfigurationManager.AppSettings("NombreDB")
 
         MiConexion.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & NombreDB & ";"
 
