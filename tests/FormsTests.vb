@@ -1,5 +1,3 @@
-Imports TestAccesDBSQLExpress.My
-
 ' Each test drives the forms as the program joins them: its default instances (My.Forms), its
 ' buttons, on a fresh database made from the shipped schema.
 Public Class FormsTests
@@ -102,7 +100,7 @@ Public Class FormsTests
             Assert.InRange(Date.Parse(Fecha), Now.AddMinutes(-1), Now)
             Assert.False(MyProject.Forms.FAgregarProducto.Visible)
             Dim Guardada As Object() = Consulta("SELECT * FROM TProductos WHERE Id = (SELECT MAX(Id) FROM TProductos)")
-            Assert.Equal(New Object() {Guardada(0), Producto, "4", "8", "Blanco", Fecha}, Consulta("SELECT * FROM TProductos WHERE Articulos = '" & Producto & "'"))
+            Assert.Equal(New Object() {Producto, "4", "8", "Blanco", Fecha}, Guardada.Skip(1))
             Dim Fila As DataRow = Principal.MisDatos.Tables("TProductos").Rows(Principal.MisDatos.Tables("TProductos").Rows.Count - 1)
             Assert.Equal(Guardada, Fila.ItemArray)
             Assert.Equal(Producto, Principal.LBTest.GetItemText(Principal.LBTest.Items(Principal.LBTest.Items.Count - 1)))
