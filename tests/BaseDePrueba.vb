@@ -1,10 +1,11 @@
 ' The database that the program's setting names, made afresh from the shipped schema.
 Friend Module BaseDePrueba
 
-    Private ReadOnly Conexion As String = "Data Source=" & Configuration.ConfigurationManager.AppSettings("NombreDB")
+    Private ReadOnly NombreDB As String = Configuration.ConfigurationManager.AppSettings("NombreDB")
+    Private ReadOnly Conexion As String = "Data Source=" & NombreDB
 
     Friend Sub NuevaBase(ByVal ParamArray Filas As String()())
-        IO.File.Delete(Configuration.ConfigurationManager.AppSettings("NombreDB"))
+        IO.File.Delete(NombreDB)
         Using MiConexion As New SqliteConnection(Conexion)
             MiConexion.Open()
             Dim MiComando As SqliteCommand = MiConexion.CreateCommand()
