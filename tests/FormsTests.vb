@@ -101,8 +101,8 @@ Public Class FormsTests
             Assert.False(MyProject.Forms.FAgregarProducto.Visible)
             Dim Guardada As Object() = Consulta("SELECT * FROM TProductos WHERE Id = (SELECT MAX(Id) FROM TProductos)")
             Assert.Equal(New Object() {Producto, "4", "8", "Blanco", Fecha}, Guardada.Skip(1))
-            Dim Fila As DataRow = Principal.MisDatos.Tables("TProductos").Rows(Principal.MisDatos.Tables("TProductos").Rows.Count - 1)
-            Assert.Equal(Guardada, Fila.ItemArray)
+            Dim Filas As DataRowCollection = Principal.MisDatos.Tables("TProductos").Rows
+            Assert.Equal(Guardada, Filas(Filas.Count - 1).ItemArray)
             Assert.Equal(Producto, Principal.LBTest.GetItemText(Principal.LBTest.Items(Principal.LBTest.Items.Count - 1)))
             Assert.Equal(Producto, Principal.CBTest.GetItemText(Principal.CBTest.Items(Principal.CBTest.Items.Count - 1)))
         Next
