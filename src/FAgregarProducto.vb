@@ -25,35 +25,38 @@ Public Class FAgregarProducto
         Dim SQLCommand As String
         FTestDB.ParametroConexion()
         FTestDB.MiConexion.Open()
-        FTestDB.MiComando = FTestDB.MiConexion.CreateCommand()
+        Try
+            FTestDB.MiComando = FTestDB.MiConexion.CreateCommand()
 
-        'Se escribe una orden SQL para añadir una nueva fila con la informacion de la ventana de dialogo
-        SQLCommand = "INSERT INTO TProductos (Articulos, Stock_A, Stock_B, Colores, Actualizacion) VALUES(@Articulos, @StockA, @StockB, @Colores, @Actualizacion); "
-        FTestDB.MiComando.CommandText = SQLCommand
-        'Parametros: Se suministran valores a los simbolos "@"
-        FTestDB.MiComando.Parameters.AddWithValue("@Articulos", TBProducto.Text)
-        FTestDB.MiComando.Parameters.AddWithValue("@StockA", TBStock1.Text)
-        FTestDB.MiComando.Parameters.AddWithValue("@StockB", TBStock2.Text)
-        FTestDB.MiComando.Parameters.AddWithValue("@Colores", TBColor.Text)
-        FTestDB.MiComando.Parameters.AddWithValue("@Actualizacion", TBActualizacion.Text)
+            'Se escribe una orden SQL para añadir una nueva fila con la informacion de la ventana de dialogo
+            SQLCommand = "INSERT INTO TProductos (Articulos, Stock_A, Stock_B, Colores, Actualizacion) VALUES(@Articulos, @StockA, @StockB, @Colores, @Actualizacion); "
+            FTestDB.MiComando.CommandText = SQLCommand
+            'Parametros: Se suministran valores a los simbolos "@"
+            FTestDB.MiComando.Parameters.AddWithValue("@Articulos", TBProducto.Text)
+            FTestDB.MiComando.Parameters.AddWithValue("@StockA", TBStock1.Text)
+            FTestDB.MiComando.Parameters.AddWithValue("@StockB", TBStock2.Text)
+            FTestDB.MiComando.Parameters.AddWithValue("@Colores", TBColor.Text)
+            FTestDB.MiComando.Parameters.AddWithValue("@Actualizacion", TBActualizacion.Text)
 
-        ' Only exactly one inserted row counts as success; otherwise nothing is added to the
-        ' table.
-        If FTestDB.MiComando.ExecuteNonQuery() = 1 Then
-        Else
+            ' Only exactly one inserted row counts as success; otherwise nothing is added to the
+            ' table.
+            If FTestDB.MiComando.ExecuteNonQuery() = 1 Then
+            Else
+                FTestDB.MiConexion.Close()
+                FTestDB.MiComando.Dispose()
+                Return False
+            End If
+
+            SQLCommand = "SELECT MAX(Id) FROM TProductos"
+            FTestDB.MiComando.CommandText = SQLCommand
+            ' The new id is taken as the largest Id in TProductos, so this query must directly follow
+            ' a successful insert.
+            IdProductoAgregado = CInt(FTestDB.MiComando.ExecuteScalar())
+        Finally
+            ' Also when the insert or the id query throws, so that the next save can open again.
             FTestDB.MiConexion.Close()
             FTestDB.MiComando.Dispose()
-            Return False
-        End If
-
-        SQLCommand = "SELECT MAX(Id) FROM TProductos"
-        FTestDB.MiComando.CommandText = SQLCommand
-        ' The new id is taken as the largest Id in TProductos, so this query must directly follow
-        ' a successful insert.
-        IdProductoAgregado = CInt(FTestDB.MiComando.ExecuteScalar())
-
-        FTestDB.MiConexion.Close()
-        FTestDB.MiComando.Dispose()
+        End Try
         Return True
     End Function
 

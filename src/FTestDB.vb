@@ -53,37 +53,40 @@ Public Class FTestDB
         ParametroConexion()
 
         MiConexion.Open()
+        Try
+            Dim MiTabla As New DataTable
 
-        Dim MiTabla As New DataTable
 
-
-        MiComando = MiConexion.CreateCommand ''crear el objeto de comando
-        MiComando.CommandType = CommandType.Text ' tipo de comando
-        MiComando.CommandText = "SELECT * FROM " & NombreTablaEnDB 'Aqui se agrega la consulta
-        Dim MiLector As OleDb.OleDbDataReader
-        MiLector = MiComando.ExecuteReader() 'Ejecución del Datareader para cargar datos con la consulta
-
-        For i As Integer = 0 To MiLector.FieldCount - 1
-            ' Columns added by name are String columns, so this path stores every value as text,
-            ' unlike the adapter load.
-            MiTabla.Columns.Add(MiLector.GetName(i)) ' Obtener el nombre del campo, NOTA: MiLector (0) el subíndice corresponde a la posición de la columna.
-        Next
-        MiTabla.TableName = NombreTablaEnDB
-
-        Do While MiLector.Read ' leer cada fila en el lector
-            ' Adds an empty row that the loop below fills by column position.
-            MiTabla.Rows.Add() ' adicionar una fila en el lector
+            MiComando = MiConexion.CreateCommand ''crear el objeto de comando
+            MiComando.CommandType = CommandType.Text ' tipo de comando
+            MiComando.CommandText = "SELECT * FROM " & NombreTablaEnDB 'Aqui se agrega la consulta
+            Dim MiLector As OleDb.OleDbDataReader
+            MiLector = MiComando.ExecuteReader() 'Ejecución del Datareader para cargar datos con la consulta
 
             For i As Integer = 0 To MiLector.FieldCount - 1
-                MiTabla.Rows(MiTabla.Rows.Count - 1)(i) = MiLector(i) 'MiLector (0) el subíndice corresponde a la posición de la columna.
+                ' Columns added by name are String columns, so this path stores every value as text,
+                ' unlike the adapter load.
+                MiTabla.Columns.Add(MiLector.GetName(i)) ' Obtener el nombre del campo, NOTA: MiLector (0) el subíndice corresponde a la posición de la columna.
             Next
+            MiTabla.TableName = NombreTablaEnDB
 
-        Loop
+            Do While MiLector.Read ' leer cada fila en el lector
+                ' Adds an empty row that the loop below fills by column position.
+                MiTabla.Rows.Add() ' adicionar una fila en el lector
 
-        MisDatos.Tables.Add(MiTabla)
+                For i As Integer = 0 To MiLector.FieldCount - 1
+                    MiTabla.Rows(MiTabla.Rows.Count - 1)(i) = MiLector(i) 'MiLector (0) el subíndice corresponde a la posición de la columna.
+                Next
 
-        MiLector.Close()
-        MiConexion.Close() 'Cierro la conexion 
+            Loop
+
+            MisDatos.Tables.Add(MiTabla)
+
+            MiLector.Close()
+        Finally
+            ' Also when the query or a row copy throws, so that the next load can open again.
+            MiConexion.Close() 'Cierro la conexion 
+        End Try
 
         MostrarDatos()
     End Sub

@@ -83,6 +83,7 @@ Public Class FormsTests
     <Fact>
     Public Sub AgregarUnProductoLoGuardaYLoMuestra()
         Principal.BCargarAdapter.PerformClick()
+        Dim Fallo As Exception = Nothing
         For Each Producto As String In {"Banco", "Cama"}
             Dim Fecha As String = Nothing
             AlProximoReposo(Sub()
@@ -92,6 +93,11 @@ Public Class FormsTests
                                     .TBStock1.Text = "4"
                                     .TBStock2.Text = "8"
                                     .TBColor.Text = "Blanco"
+                                    If Producto = "Banco" Then ' a save that fails leaves the next one working
+                                        Consulta("ALTER TABLE TProductos RENAME TO Apartada")
+                                        Fallo = Record.Exception(Sub() .BOK.PerformClick())
+                                        Consulta("ALTER TABLE Apartada RENAME TO TProductos")
+                                    End If
                                     .BOK.PerformClick()
                                 End With
                             End Sub)
@@ -107,6 +113,7 @@ Public Class FormsTests
             Assert.Equal(Producto, Principal.CBTest.GetItemText(Principal.CBTest.Items(Principal.CBTest.Items.Count - 1)))
         Next
         Assert.Equal(5, Principal.DGVTest.Rows.Count - 1)
+        Assert.NotNull(Fallo)
     End Sub
 
     <Fact>
