@@ -42,8 +42,6 @@ Public Class FAgregarProducto
             ' table.
             If FTestDB.MiComando.ExecuteNonQuery() = 1 Then
             Else
-                FTestDB.MiConexion.Close()
-                FTestDB.MiComando.Dispose()
                 Return False
             End If
 
@@ -53,7 +51,7 @@ Public Class FAgregarProducto
             ' a successful insert.
             IdProductoAgregado = CInt(FTestDB.MiComando.ExecuteScalar())
         Finally
-            ' Also when the insert or the id query throws, so that the next save can open again.
+            ' Whether the save succeeds, fails or throws, so that the next save can open again.
             FTestDB.MiConexion.Close()
             FTestDB.MiComando.Dispose()
         End Try
