@@ -131,11 +131,8 @@ Public Class FTestDB
             ' they share this one manager and moving Position moves them all together.
             With Me.BindingContext.Item(MisDatos.Tables(NombreTablaEnDB)) 'opcion con BindingManager
 
-                Dim AccionBoton As Object
-
                 ' Dispatches on the button's Name, so renaming a button breaks its Case.
-                AccionBoton = sender.name
-                Select Case AccionBoton
+                Select Case sender.Name
                     Case "BPrimero"
                         .Position = 0
                     Case "BAnterior"
